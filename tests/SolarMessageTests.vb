@@ -13,7 +13,7 @@ Public Class SolarMessageTests
             Dim form As Form = Nothing
             For i = 1 To 300
                 form = Application.OpenForms.OfType(Of SolarMessage.IHMSolar)().FirstOrDefault()
-                If form IsNot Nothing AndAlso form.IsHandleCreated AndAlso form.Visible Then Exit For
+                If form IsNot Nothing AndAlso form.IsHandleCreated AndAlso form.Visible AndAlso form.InvokeRequired Then Exit For
                 Thread.Sleep(100)
             Next
             Assert.NotNull(form)
