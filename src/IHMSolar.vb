@@ -6,7 +6,7 @@ Public Class IHMSolar
     Dim TXT_Ligne4 As String = "Please follow the onsite instructions."
     Dim TXT_Ligne5 As String = "Close"
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub IHMSolar_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim oXmlDoc As New XmlDocument
         oXmlDoc.XmlResolver = Nothing
